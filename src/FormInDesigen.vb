@@ -34,10 +34,10 @@ Public Class FormInDesigen
     ''' The active control has already been set by the MouseDown handler, so ShowProperties sees the
     ''' clicked control.
     ''' </summary>
-    Public Sub Item_Click(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Public Sub Item_Click(sender As Object, e As System.EventArgs)
         Tools.ShowProperties()
     End Sub
-    Public Sub Label_Click(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Public Sub Label_Click(sender As Object, e As System.EventArgs)
         ' Only attached to labels, so the cast holds. A click alone does not move focus to a
         ' label, which is why it is made active explicitly.
         Dim temLabel As Label = sender

@@ -807,11 +807,11 @@ Public Class Tools
     ''' <summary>
     ''' This relies on Item_MouseDown having already made the sender the active control.
     ''' </summary>
-    Public Sub Item_Click(sender As Object, e As MouseEventArgs)
+    Public Sub Item_Click(sender As Object, e As EventArgs)
         ShowProperties()
     End Sub
 
-    Public Sub Label_Click(sender As Object, e As MouseEventArgs)
+    Public Sub Label_Click(sender As Object, e As EventArgs)
         Dim newinnerForm As Label = sender
         innerForm.ActiveControl = newinnerForm
         ShowProperties()
