@@ -65,7 +65,7 @@ Public Class FormInDesigen
         Me.ActiveControl.Cursor = Cursors.SizeAll
     End Sub
     Public Sub Item_MouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs)
-        If Me.ActiveControl.Capture = True Then
+        If sender.Capture = True Then
             Dim dX, dY As Integer
             ' The event coordinates are relative to the control, so subtracting half its size
             ' keeps the control's centre under the pointer. For example, a 60x50 button pressed at

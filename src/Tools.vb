@@ -856,7 +856,9 @@ Public Class Tools
     ''' </summary>
     Public Sub Item_MouseMove(sender As Object, e As MouseEventArgs)
 
-        If innerForm.ActiveControl.Capture Then
+        ' Only the pressed control, which MouseDown made active, holds the capture. Hovering
+        ' reads no ActiveControl, which is Nothing after builed.
+        If sender.Capture Then
             Dim halfwidth = CInt(e.X - innerForm.ActiveControl.Width / 2)
             Dim halfheig = CInt(e.Y - innerForm.ActiveControl.Height / 2)
 
