@@ -728,6 +728,8 @@ Public Class Tools
     End Sub
 
     Private Sub ItemsBox_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ItemsBox.SelectedIndexChanged
+        ' Set here because a hidden anchored button keeps a stale distance from the right edge.
+        DeleteItemButton.Left = ItemsBox.Right - DeleteItemButton.Width
         DeleteItemButton.Visible = True
     End Sub
 
