@@ -62,7 +62,7 @@ Public Class Functions
     ''' so input already starting with "#" works.
     ''' </summary>
     Public Shared Function translateColorIntoHtml(ByVal Color As String)
-        Dim newColor As String = "#" & Color.Replace("ا", "a").Replace("ب", "b").Replace("ج", "c").Replace("د", "d").Replace("ه", "e").Replace("و", "f").Replace("##", "#")
+        Dim newColor As String = ("#" & Color.Replace("ا", "a").Replace("ب", "b").Replace("ج", "c").Replace("د", "d").Replace("ه", "e").Replace("و", "f")).Replace("##", "#")
         Return newColor
     End Function
     Public Shared Function translateColorIntoArabic(ByVal Color As String)
