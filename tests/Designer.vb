@@ -42,6 +42,12 @@ Friend Module Designer
         Return New MouseEventArgs(button, 1, x, y, 0)
     End Function
 
+    ''' <summary>The toolbox entries that place a control, Button (Adder2) to TrackBar (Adder11).</summary>
+    Friend Function Adders(tools As ADesigner.Tools) As Label()
+        Return {tools.Adder2, tools.Adder3, tools.Adder4, tools.Adder5, tools.Adder6, tools.Adder7,
+                tools.Adder8, tools.Adder9, tools.Adder10, tools.Adder11}
+    End Function
+
     ''' <summary>
     ''' Places a control of the toolbox entry's kind at (x, y) and returns it.
     ''' </summary>

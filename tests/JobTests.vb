@@ -49,8 +49,7 @@ Public Class JobTests
     <Fact>
     Public Sub EachToolboxEntryPlacesItsKindUnderOneCounter()
         Dim tools = NewTools(), form = Surface(tools)
-        Dim adders = {tools.Adder2, tools.Adder3, tools.Adder4, tools.Adder5, tools.Adder6, tools.Adder7,
-                      tools.Adder8, tools.Adder9, tools.Adder10, tools.Adder11}
+        Dim adders = Designer.Adders(tools)
         Dim kinds = {GetType(Button), GetType(TextBox), GetType(RichTextBox), GetType(CheckBox), GetType(Label),
                      GetType(PictureBox), GetType(ComboBox), GetType(ProgressBar), GetType(ListBox), GetType(TrackBar)}
         For i = 0 To 9

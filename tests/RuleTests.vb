@@ -7,9 +7,7 @@ Imports System.IO
 Public Class RuleTests
 
     Private Shared Function PlaceEveryKind(tools As ADesigner.Tools) As Control()
-        Dim adders = {tools.Adder2, tools.Adder3, tools.Adder4, tools.Adder5, tools.Adder6, tools.Adder7,
-                      tools.Adder8, tools.Adder9, tools.Adder10, tools.Adder11}
-        Return adders.Select(Function(adder, i) Place(tools, adder, 10 * i, 5 * i)).ToArray()
+        Return Adders(tools).Select(Function(adder, i) Place(tools, adder, 10 * i, 5 * i)).ToArray()
     End Function
 
     Private Shared Function Kinds(controls As IEnumerable) As String()
