@@ -277,6 +277,7 @@ Public Class Tools
                 AddHandler Newbutton.Click, AddressOf Item_Click
             End If
         Next
+        innerForm.UpdateListItems()
         innerForm.Focus()
     End Sub
 

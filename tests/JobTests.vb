@@ -186,6 +186,7 @@ Public Class JobTests
         Assert.Equal("تجربة", form.Text)
         Dim button = form.Controls("زر_حفظ"), label = form.Controls("ملصق_اسم")
         Assert.Equal(2, form.Controls.Count)
+        Assert.Equal({"زر_حفظ", "ملصق_اسم"}, tools.ItemsBox.Items.Cast(Of String))
         ' Hovering before any press reads no active control.
         Raise(button, "OnMouseMove", Press(1, 1))
         Raise(label, "OnMouseMove", Press(1, 1))
@@ -198,6 +199,8 @@ Public Class JobTests
         Raise(label, "OnMouseUp", Press(55, 20, MouseButtons.Right))
         Raise(label, "OnClick", EventArgs.Empty)
         Assert.Equal({"ملصق_اسم", "30", "110"}, {tools.ItemVarName.Text, tools.ItemX.Text, tools.ItemY.Text})
+        tools.ItemsBox.SelectedIndex = 0 : tools.DeleteItem()
+        Assert.Equal({label}, form.Controls.Cast(Of Control))
     End Sub
 
     <Fact>
