@@ -9,7 +9,7 @@ Public Class Functions
     Public Shared Function ConvertWidthIntoTiknterSystem(ByVal i As Double) As Double
         If i <= 65 Then
             Return Math.Round(i * (35 / 300)) + 1
-        ElseIf i > 70 And i <= 90 Then
+        ElseIf i > 65 And i <= 90 Then
             Return Math.Round(i * (35 / 300)) + 2
         ElseIf i >= 91 And i <= 100 Then
             Return Math.Round(i * (35 / 300)) + 3

@@ -111,8 +111,8 @@ Public Class RuleTests
 
     <Fact>
     Public Sub SizesConvertToCharacterUnitsByBand()
-        Assert.Equal({8.0, 11, 14, 17, 20, 22, 27, 30, 39},
-                     {60, 80, 95, 110, 125, 140, 170, 190, 240}.Select(Function(w) ConvertWidthIntoTiknterSystem(w)))
+        Assert.Equal({8.0, 10, 11, 14, 17, 20, 22, 27, 30, 39},
+                     {60, 68, 80, 95, 110, 125, 140, 170, 190, 240}.Select(Function(w) ConvertWidthIntoTiknterSystem(w)))
         Assert.Equal({6.0, 15}, {99, 200}.Select(Function(h) CDbl(ConvertHeightIntoTiknterSystem(h))))
     End Sub
 End Class
