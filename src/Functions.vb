@@ -11,7 +11,7 @@ Public Class Functions
             Return Math.Round(i * (35 / 300)) + 1
         ElseIf i > 65 And i <= 90 Then
             Return Math.Round(i * (35 / 300)) + 2
-        ElseIf i >= 91 And i <= 100 Then
+        ElseIf i > 90 And i <= 100 Then
             Return Math.Round(i * (35 / 300)) + 3
         ElseIf i >= 100 And i <= 120 Then
             Return Math.Round(i * (35 / 300)) + 4
@@ -69,6 +69,16 @@ Public Class Functions
         ' Upper-cases first so both letter cases map. For example, "#ff0000" gives "وو0000".
         Dim newColor As String = Color.ToUpper().Replace("#", "").Replace("A", "ا").Replace("B", "ب").Replace("C", "ج").Replace("D", "د").Replace("E", "ه").Replace("F", "و")
         Return newColor
+    End Function
+    ''' <summary>
+    ''' Keeps a text out of the .des separators: "%", "|" and vbCr become "%25", "%7C" and "%0D".
+    ''' translateDesIntoText reverses it.
+    ''' </summary>
+    Public Shared Function translateTextIntoDes(ByVal Text As String) As String
+        Return Text.Replace("%", "%25").Replace("|", "%7C").Replace(vbCr, "%0D")
+    End Function
+    Public Shared Function translateDesIntoText(ByVal Text As String) As String
+        Return Text.Replace("%0D", vbCr).Replace("%7C", "|").Replace("%25", "%")
     End Function
     Public Shared Function translateCurserIntoArabic(ByVal curser)
         ' Cursors not listed fall back to "عادي".

@@ -33,26 +33,26 @@ Public Class Tools
         ' Str puts a leading space before non-negative numbers, so Str(800) is " 800", which is
         ' why most numeric fields are trimmed. Str always writes "." as the decimal point, as in "
         ' 8.25".
-        VB = "Form|" + innerForm.Text.Trim + "|" + translateColorIntoArabic(GetHexColor(innerForm.BackColor)).Trim + "|" + Str(innerForm.Width) + "|" + Str(innerForm.Height) + "|" + translateCurserIntoArabic(innerForm.Cursor) + vbCr
+        VB = "Form|" + translateTextIntoDes(innerForm.Text.Trim) + "|" + translateColorIntoArabic(GetHexColor(innerForm.BackColor)).Trim + "|" + Str(innerForm.Width) + "|" + Str(innerForm.Height) + "|" + translateCurserIntoArabic(innerForm.Cursor) + vbCr
         For Each item As Control In innerForm.Controls
             ' Matching is on the exact runtime type name. A control of any type not listed here,
             ' including a subclass, is left out of the file.
             If item.GetType.ToString.Replace("System.Windows.Forms.", "") = "Button" Then
                 ' Button fields are name, text, back, fore, width, height, font size, cursor, x,
                 ' y, which builed reads back as Vars(1) to Vars(10).
-                VB += "Button|" + item.Name.Trim + "|" + item.Text + "|" + translateColorIntoArabic(GetHexColor(item.BackColor)).Trim + "|" + translateColorIntoArabic(GetHexColor(item.ForeColor)).Trim + "|" + Str(item.Width).Trim() + "|" + Str(item.Height).Trim() + "|" + Str(item.Font.Size).Trim + "|" + translateCurserIntoArabic(item.Cursor) + "|" + Str(item.Location.X).Trim + "|" + Str(item.Location.Y).Trim + vbCr
+                VB += "Button|" + item.Name.Trim + "|" + translateTextIntoDes(item.Text) + "|" + translateColorIntoArabic(GetHexColor(item.BackColor)).Trim + "|" + translateColorIntoArabic(GetHexColor(item.ForeColor)).Trim + "|" + Str(item.Width).Trim() + "|" + Str(item.Height).Trim() + "|" + Str(item.Font.Size).Trim + "|" + translateCurserIntoArabic(item.Cursor) + "|" + Str(item.Location.X).Trim + "|" + Str(item.Location.Y).Trim + vbCr
             ElseIf item.GetType.ToString.Replace("System.Windows.Forms.", "") = "Label" Then
-                VB += "Label|" + item.Name.Trim + "|" + item.Text + "|" + translateColorIntoArabic(GetHexColor(item.BackColor)).Trim + "|" + translateColorIntoArabic(GetHexColor(item.ForeColor)).Trim + "|" + Str(item.Width).Trim() + "|" + Str(item.Height).Trim() + "|" + Str(item.Font.Size).Trim + "|" + translateCurserIntoArabic(item.Cursor).Trim + "|" + Str(item.Location.X).Trim + "|" + Str(item.Location.Y).Trim + vbCr
+                VB += "Label|" + item.Name.Trim + "|" + translateTextIntoDes(item.Text) + "|" + translateColorIntoArabic(GetHexColor(item.BackColor)).Trim + "|" + translateColorIntoArabic(GetHexColor(item.ForeColor)).Trim + "|" + Str(item.Width).Trim() + "|" + Str(item.Height).Trim() + "|" + Str(item.Font.Size).Trim + "|" + translateCurserIntoArabic(item.Cursor).Trim + "|" + Str(item.Location.X).Trim + "|" + Str(item.Location.Y).Trim + vbCr
             ElseIf item.GetType.ToString.Replace("System.Windows.Forms.", "") = "TextBox" Then
                 ' TextBox stores no height, so font size sits at index 6 and every later field
                 ' moves down one.
-                VB += "TextBox|" + item.Name.Trim + "|" + item.Text + "|" + translateColorIntoArabic(GetHexColor(item.BackColor)).Trim + "|" + translateColorIntoArabic(GetHexColor(item.ForeColor)).Trim + "|" + Str(item.Width).Trim() + "|" + Str(item.Font.Size) + "|" + translateCurserIntoArabic(item.Cursor).Trim + "|" + Str(item.Location.X).Trim + "|" + Str(item.Location.Y).Trim + vbCr
+                VB += "TextBox|" + item.Name.Trim + "|" + translateTextIntoDes(item.Text) + "|" + translateColorIntoArabic(GetHexColor(item.BackColor)).Trim + "|" + translateColorIntoArabic(GetHexColor(item.ForeColor)).Trim + "|" + Str(item.Width).Trim() + "|" + Str(item.Font.Size) + "|" + translateCurserIntoArabic(item.Cursor).Trim + "|" + Str(item.Location.X).Trim + "|" + Str(item.Location.Y).Trim + vbCr
             ElseIf item.GetType.ToString.Replace("System.Windows.Forms.", "") = "RichTextBox" Then
-                VB += "RichTextBox|" + item.Name.Trim + "|" + item.Text + "|" + translateColorIntoArabic(GetHexColor(item.BackColor)).Trim + "|" + translateColorIntoArabic(GetHexColor(item.ForeColor)).Trim + "|" + Str(item.Width).Trim() + "|" + Str(item.Height).Trim() + "|" + Str(item.Font.Size).Trim + "|" + translateCurserIntoArabic(item.Cursor).Trim + "|" + Str(item.Location.X).Trim + "|" + Str(item.Location.Y).Trim + vbCr
+                VB += "RichTextBox|" + item.Name.Trim + "|" + translateTextIntoDes(item.Text) + "|" + translateColorIntoArabic(GetHexColor(item.BackColor)).Trim + "|" + translateColorIntoArabic(GetHexColor(item.ForeColor)).Trim + "|" + Str(item.Width).Trim() + "|" + Str(item.Height).Trim() + "|" + Str(item.Font.Size).Trim + "|" + translateCurserIntoArabic(item.Cursor).Trim + "|" + Str(item.Location.X).Trim + "|" + Str(item.Location.Y).Trim + vbCr
 
             ElseIf item.GetType.ToString.Replace("System.Windows.Forms.", "") = "CheckBox" Then
                 ' CheckBox stores neither height nor font size.
-                VB += "CheckBox|" + item.Name.Trim + "|" + item.Text + "|" + translateColorIntoArabic(GetHexColor(item.BackColor)).Trim + "|" + translateColorIntoArabic(GetHexColor(item.ForeColor)).Trim + "|" + Str(item.Width).Trim() + "|" + translateCurserIntoArabic(item.Cursor).Trim + "|" + Str(item.Location.X).Trim + "|" + Str(item.Location.Y).Trim + vbCr
+                VB += "CheckBox|" + item.Name.Trim + "|" + translateTextIntoDes(item.Text) + "|" + translateColorIntoArabic(GetHexColor(item.BackColor)).Trim + "|" + translateColorIntoArabic(GetHexColor(item.ForeColor)).Trim + "|" + Str(item.Width).Trim() + "|" + translateCurserIntoArabic(item.Cursor).Trim + "|" + Str(item.Location.X).Trim + "|" + Str(item.Location.Y).Trim + vbCr
 
             ElseIf item.GetType.ToString.Replace("System.Windows.Forms.", "") = "PictureBox" Then
                 ' PictureBox stores no text and no font size.
@@ -92,7 +92,7 @@ Public Class Tools
             ' This is a plain If, not part of the chain below, so the Form record is tested on its
             ' own.
             If Vars(0) = "Form" Then
-                innerForm.Text = Vars(1) ''تعيين عنوان
+                innerForm.Text = translateDesIntoText(Vars(1)) ''تعيين عنوان
                 innerForm.BackColor = HexToColor(translateColorIntoHtml(Vars(2))) '' تعيين لون الخلفية
 
                 ' The string fields convert to Integer implicitly, both here and in the size and
@@ -106,14 +106,14 @@ Public Class Tools
                 Dim Newbutton As New Button
 
                 Newbutton.Name = Vars(1)
-                Newbutton.Text = Vars(2)
+                Newbutton.Text = translateDesIntoText(Vars(2))
                 Newbutton.BackColor = HexToColor(translateColorIntoHtml(Vars(3)))
                 Newbutton.ForeColor = HexToColor(translateColorIntoHtml(Vars(4)))
                 Newbutton.Width = Vars(5)
                 Newbutton.Height = Vars(6)
                 ' Only the size is stored, so every loaded control gets Tahoma Regular whatever
                 ' font it had.
-                Newbutton.Font = New Font("tahoma", Convert.ToSingle(Vars(7)), FontStyle.Regular)
+                Newbutton.Font = New Font("tahoma", Convert.ToSingle(Vars(7), Globalization.CultureInfo.InvariantCulture), FontStyle.Regular)
                 Newbutton.Cursor = translateCurserIntoVB(Vars(8))
                 Newbutton.Location = New Point(Vars(9), Vars(10))
 
@@ -130,12 +130,12 @@ Public Class Tools
                 Dim Newbutton As New Label
 
                 Newbutton.Name = Vars(1)
-                Newbutton.Text = Vars(2)
+                Newbutton.Text = translateDesIntoText(Vars(2))
                 Newbutton.BackColor = HexToColor(translateColorIntoHtml(Vars(3)))
                 Newbutton.ForeColor = HexToColor(translateColorIntoHtml(Vars(4)))
                 Newbutton.Width = Vars(5)
                 Newbutton.Height = Vars(6)
-                Newbutton.Font = New Font("tahoma", Convert.ToSingle(Vars(7)), FontStyle.Regular)
+                Newbutton.Font = New Font("tahoma", Convert.ToSingle(Vars(7), Globalization.CultureInfo.InvariantCulture), FontStyle.Regular)
 
                 Newbutton.Cursor = translateCurserIntoVB(Vars(8))
 
@@ -153,11 +153,11 @@ Public Class Tools
                 Dim Newbutton As New TextBox           ''============================================== عنصر حقل ادخال
 
                 Newbutton.Name = Vars(1)
-                Newbutton.Text = Vars(2)
+                Newbutton.Text = translateDesIntoText(Vars(2))
                 Newbutton.BackColor = HexToColor(translateColorIntoHtml(Vars(3)))
                 Newbutton.ForeColor = HexToColor(translateColorIntoHtml(Vars(4)))
                 Newbutton.Width = Vars(5)
-                Newbutton.Font = New Font("tahoma", Convert.ToSingle(Vars(6)), FontStyle.Regular)
+                Newbutton.Font = New Font("tahoma", Convert.ToSingle(Vars(6), Globalization.CultureInfo.InvariantCulture), FontStyle.Regular)
                 Newbutton.Cursor = translateCurserIntoVB(Vars(7))
                 Newbutton.Location = New Point(Vars(8), Vars(9))
                 innerForm.Controls.Add(Newbutton)
@@ -170,12 +170,12 @@ Public Class Tools
                 Dim Newbutton As New RichTextBox        ''============================================== عنصر مربع ادخال
 
                 Newbutton.Name = Vars(1)
-                Newbutton.Text = Vars(2)
+                Newbutton.Text = translateDesIntoText(Vars(2))
                 Newbutton.BackColor = HexToColor(translateColorIntoHtml(Vars(3)))
                 Newbutton.ForeColor = HexToColor(translateColorIntoHtml(Vars(4)))
                 Newbutton.Width = Vars(5)
                 Newbutton.Height = Vars(6)
-                Newbutton.Font = New Font("tahoma", Convert.ToSingle(Vars(7)), FontStyle.Regular)
+                Newbutton.Font = New Font("tahoma", Convert.ToSingle(Vars(7), Globalization.CultureInfo.InvariantCulture), FontStyle.Regular)
                 Newbutton.Cursor = translateCurserIntoVB(Vars(8))
                 Newbutton.Location = New Point(Vars(9), Vars(10))
                 Newbutton.BorderStyle = BorderStyle.None
@@ -188,7 +188,7 @@ Public Class Tools
                 Dim Newbutton As New CheckBox              ''============================================== عنصر مربع التحقق
 
                 Newbutton.Name = Vars(1)
-                Newbutton.Text = Vars(2)
+                Newbutton.Text = translateDesIntoText(Vars(2))
                 Newbutton.BackColor = HexToColor(translateColorIntoHtml(Vars(3)))
                 Newbutton.ForeColor = HexToColor(translateColorIntoHtml(Vars(4)))
                 Newbutton.Width = Vars(5)
@@ -224,7 +224,7 @@ Public Class Tools
                 Newbutton.BackColor = HexToColor(translateColorIntoHtml(Vars(2)))
                 Newbutton.ForeColor = HexToColor(translateColorIntoHtml(Vars(3)))
                 Newbutton.Width = Vars(4)
-                Newbutton.Font = New Font("tahoma", Convert.ToSingle(Vars(5)), FontStyle.Regular)
+                Newbutton.Font = New Font("tahoma", Convert.ToSingle(Vars(5), Globalization.CultureInfo.InvariantCulture), FontStyle.Regular)
                 Newbutton.Cursor = translateCurserIntoVB(Vars(6))
                 Newbutton.Location = New Point(Vars(7), Vars(8))
                 innerForm.Controls.Add(Newbutton)
@@ -233,19 +233,16 @@ Public Class Tools
                 AddHandler Newbutton.MouseDown, AddressOf Item_MouseDown
                 AddHandler Newbutton.Click, AddressOf Item_Click
             ElseIf Vars(0) = "ListBox" Then                    ''============================================== عنصر عارض القوائم
-                ' ListBox records are rebuilt as a RichTextBox, so after loading they are saved
-                ' and generated as a RichTextBox.
-                Dim Newbutton As New RichTextBox
+                Dim Newbutton As New ListBox
 
                 Newbutton.Name = Vars(1)
                 Newbutton.BackColor = HexToColor(translateColorIntoHtml(Vars(2)))
                 Newbutton.ForeColor = HexToColor(translateColorIntoHtml(Vars(3)))
                 Newbutton.Width = Vars(4)
                 Newbutton.Height = Vars(5)
-                Newbutton.Font = New Font("tahoma", Convert.ToSingle(Vars(6)), FontStyle.Regular)
+                Newbutton.Font = New Font("tahoma", Convert.ToSingle(Vars(6), Globalization.CultureInfo.InvariantCulture), FontStyle.Regular)
                 Newbutton.Cursor = translateCurserIntoVB(Vars(7))
                 Newbutton.Location = New Point(Vars(8), Vars(9))
-                Newbutton.BorderStyle = BorderStyle.None
                 innerForm.Controls.Add(Newbutton)
                 AddHandler Newbutton.MouseUp, AddressOf Item_MouseUp
                 AddHandler Newbutton.MouseMove, AddressOf Item_MouseMove
@@ -736,7 +733,7 @@ Public Class Tools
 
     Private Sub حفظباسمToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles حفظباسمToolStripMenuItem.Click
         Dim Save As New SaveFileDialog
-        Save.Filter = "A++ File|.ar"
+        Save.Filter = "A++ File|*.ar"
         If Save.ShowDialog = DialogResult.OK Then
             ' The path is kept so autoSave rewrites this file on every tick and the run command
             ' reuses it.
@@ -766,16 +763,17 @@ Public Class Tools
     Private Sub فتحتصميمToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OpToolStripMenuItem.Click
         Dim open As New OpenFileDialog
         If open.ShowDialog = DialogResult.OK Then
-            ' The path is set before loading, so autoSave starts writing the layout back to this
-            ' file.
-            DesFileName = open.FileName
+            ' The path is set only after loading succeeds, so autoSave writes neither a partly
+            ' loaded layout over this file nor over the file that was open before.
+            DesFileName = Nothing
             builed(open.FileName)
+            DesFileName = open.FileName
         End If
     End Sub
 
     Private Sub SvToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SvToolStripMenuItem.Click
         Dim save As New SaveFileDialog
-        save.Filter = "A++ Designer File|.des"
+        save.Filter = "A++ Designer File|*.des"
         If save.ShowDialog = DialogResult.OK Then
             DesFileName = save.FileName
             File.WriteAllText(save.FileName, GenerateDesigneCode())
@@ -875,8 +873,15 @@ Public Class Tools
         innerForm.ActiveControl.Cursor = FormInDesigen.ActiveCountrolCurser
     End Sub
 
+    ' Where the splash was grabbed, relative to the window, so the drag keeps that point under
+    ' the pointer.
+    Dim X, Y As Integer
+    Private Sub bootPict_MouseDown(sender As Object, e As Windows.Forms.MouseEventArgs) Handles bootPict.MouseDown
+        X = MousePosition.X - Left
+        Y = MousePosition.Y - Top
+    End Sub
+
     Private Sub bootPict_MouseMove(sender As Object, e As Windows.Forms.MouseEventArgs) Handles bootPict.MouseMove
-        Dim X, Y As Integer
         If (e.Button = MouseButtons.Left) Then
             Dim mousePoint As Point = MousePosition
             mousePoint.X -= X

@@ -40,10 +40,13 @@ Public Class JobTests
         Dim tools = NewTools()
         tools.Location = New Point(300, 300)
         Cursor.Position = New Point(123, 45)
-        Raise(tools.bootPict, "OnMouseMove", Press(5, 5, MouseButtons.None))
+        Raise(tools.bootPict, "OnMouseDown", Press(5, 5))
+        Dim grabbed = Control.MousePosition
+        Cursor.Position = New Point(133, 65)
+        Raise(tools.bootPict, "OnMouseMove", Press(15, 25, MouseButtons.None))
         Assert.Equal(New Point(300, 300), tools.Location)
-        Raise(tools.bootPict, "OnMouseMove", Press(5, 5))
-        Assert.Equal(Control.MousePosition, tools.Location)
+        Raise(tools.bootPict, "OnMouseMove", Press(15, 25))
+        Assert.Equal(New Point(300 + Control.MousePosition.X - grabbed.X, 300 + Control.MousePosition.Y - grabbed.Y), tools.Location)
     End Sub
 
     <Fact>
@@ -201,6 +204,13 @@ Public Class JobTests
         Assert.Equal({"ملصق_اسم", "30", "110"}, {tools.ItemVarName.Text, tools.ItemX.Text, tools.ItemY.Text})
         tools.ItemsBox.SelectedIndex = 0 : tools.DeleteItem()
         Assert.Equal({label}, form.Controls.Cast(Of Control))
+        ' A layout that fails partway is autosaved neither over itself nor over the open design.
+        Handle(tools, "autoSave_Tick")
+        Dim kept = IO.File.ReadAllText(file), bad = NewFile(".des")
+        IO.File.WriteAllText(bad, "Button|زر|نص|zz")
+        Assert.Throws(Of ArgumentException)(Sub() Answering(bad, Sub() tools.OpToolStripMenuItem.PerformClick()))
+        Handle(tools, "autoSave_Tick")
+        Assert.Equal({kept, "Button|زر|نص|zz"}, {IO.File.ReadAllText(file), IO.File.ReadAllText(bad)})
     End Sub
 
     <Fact>

@@ -18,6 +18,8 @@ Public Class RuleTests
     Public Sub DesignRecordsOfEveryKindLoadBackThroughBuiled()
         Dim tools = NewTools(), file = Path.GetTempFileName()
         Dim placed = PlaceEveryKind(tools)
+        Surface(tools).Text = "a|b%7C"
+        placed(3).Text = "x|y" & vbCrLf & "z%"
         Dim records = CStr(tools.GenerateDesigneCode()).Split(vbCr)
         Assert.Equal({"Form", "Button", "TextBox", "RichTextBox", "CheckBox", "Label", "PictureBox", "ComboBox",
                       "ProgressBar", "ListBox", "TrackBar", ""}, records.Select(Function(r) r.Split("|"c)(0)))
@@ -27,16 +29,24 @@ Public Class RuleTests
 
         IO.File.WriteAllText(file, String.Join(vbCr, records))
         Dim loaded = NewTools(), form = Surface(loaded)
-        loaded.builed(file)
-        ' PictureBox records come back as labels and ListBox records as rich text boxes.
+        ' Font sizes load alike where the decimal separator is a comma.
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Try
+            loaded.builed(file)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+        End Try
+        ' PictureBox records come back as labels.
         Assert.Equal({"Button", "TextBox", "RichTextBox", "CheckBox", "Label", "Label", "ComboBox", "ProgressBar",
-                      "RichTextBox", "TrackBar"}, Kinds(form.Controls))
+                      "ListBox", "TrackBar"}, Kinds(form.Controls))
+        Assert.Equal({"a|b%7C", "x|y" & vbCrLf & "z%"}, {form.Text, form.Controls(3).Text})
+        Assert.Equal(CType(placed(8), ListBox).BorderStyle, CType(form.Controls(8), ListBox).BorderStyle)
         Assert.Equal(placed.Select(Function(c) c.Name & c.Location.ToString() & c.Width),
                      form.Controls.Cast(Of Control).Select(Function(c) c.Name & c.Location.ToString() & c.Width))
         Dim again = CStr(loaded.GenerateDesigneCode()).Split(vbCr)
-        Assert.Equal(records.Where(Function(r, i) i <> 6 AndAlso i <> 9), again.Where(Function(r, i) i <> 6 AndAlso i <> 9))
+        Assert.Equal(records.Where(Function(r, i) i <> 6), again.Where(Function(r, i) i <> 6))
         Assert.StartsWith("Label|صورة5|", again(6))
-        Assert.StartsWith("RichTextBox|عارض_القوائم8|", again(9))
     End Sub
 
     <Fact>
@@ -111,8 +121,8 @@ Public Class RuleTests
 
     <Fact>
     Public Sub SizesConvertToCharacterUnitsByBand()
-        Assert.Equal({8.0, 10, 11, 14, 17, 20, 22, 27, 30, 39},
-                     {60, 68, 80, 95, 110, 125, 140, 170, 190, 240}.Select(Function(w) ConvertWidthIntoTiknterSystem(w)))
+        Assert.Equal({8.0, 10, 11, 14, 14, 17, 20, 22, 27, 30, 39},
+                     {60, 68, 80, 90.5, 95, 110, 125, 140, 170, 190, 240}.Select(Function(w) ConvertWidthIntoTiknterSystem(w)))
         Assert.Equal({6.0, 15}, {99, 200}.Select(Function(h) CDbl(ConvertHeightIntoTiknterSystem(h))))
     End Sub
 End Class
