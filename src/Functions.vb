@@ -6,7 +6,7 @@ Public Class Functions
     ''' Pixels to character units: about 8.57 px per unit, plus a step that grows with width. For
     ''' example, 60 gives 7 + 1 = 8, and 240 gives 28 + 11 = 39.
     ''' </summary>
-    Public Shared Function ConvertWidthIntoTiknterSystem(ByVal i As Double) As Double
+    Public Shared Function ConvertWidthIntoTkinterSystem(ByVal i As Double) As Double
         If i <= 65 Then
             Return Math.Round(i * (35 / 300)) + 1
         ElseIf i > 65 And i <= 90 Then
@@ -31,7 +31,7 @@ Public Class Functions
     ''' About 16.7 px per row, with extra rows from 100 px up. For example, 50 gives 3, and 200
     ''' gives 12 + 3 = 15.
     ''' </summary>
-    Public Shared Function ConvertHeightIntoTiknterSystem(i)
+    Public Shared Function ConvertHeightIntoTkinterSystem(i)
         If i >= 100 Then
             Return Math.Round(i * (3 / 50)) + (Math.Round(i / 50) - 1)
         Else

@@ -293,47 +293,47 @@ Public Class Tools
 
         For Each item As Control In innerForm.Controls
             If item.GetType.ToString.Replace("System.Windows.Forms.", "") = "Button" Then
-                ' Width and height go through the ConvertWidthIntoTiknterSystem and
-                ' ConvertHeightIntoTiknterSystem helpers, but the position on the next line is
+                ' Width and height go through the ConvertWidthIntoTkinterSystem and
+                ' ConvertHeightIntoTkinterSystem helpers, but the position on the next line is
                 ' written in raw pixels.
-                VbCode &= vbCrLf & item.Name + " = زر(النص = '" + item.Text + "' , لون_الخلفية = '" + translateColorIntoArabic(GetHexColor(item.BackColor)) + "' , المؤشر = '" + translateCurserIntoArabic(item.Cursor) + "' , لون_الخط = '" + translateColorIntoArabic(GetHexColor(item.ForeColor)) + "' , العرض = " + Str(ConvertWidthIntoTiknterSystem(item.Width)) + ", حجم_الخط =" + Str(item.Font.Size) + " , الطول = " + Str(ConvertHeightIntoTiknterSystem(item.Height)) + ")"
+                VbCode &= vbCrLf & item.Name + " = زر(النص = '" + item.Text + "' , لون_الخلفية = '" + translateColorIntoArabic(GetHexColor(item.BackColor)) + "' , المؤشر = '" + translateCurserIntoArabic(item.Cursor) + "' , لون_الخط = '" + translateColorIntoArabic(GetHexColor(item.ForeColor)) + "' , العرض = " + Str(ConvertWidthIntoTkinterSystem(item.Width)) + ", حجم_الخط =" + Str(item.Font.Size) + " , الطول = " + Str(ConvertHeightIntoTkinterSystem(item.Height)) + ")"
                 VbCode += vbCrLf & item.Name & ".تحديد_احداثي_العرض(س = " & Str(item.Left) & " , ص = " & Str(item.Top) & ")"
                 VbCode += vbCrLf + vbCrLf
             ElseIf item.GetType.ToString.Replace("System.Windows.Forms.", "") = "TextBox" Then
-                VbCode &= vbCrLf & item.Name + " = حقل_ادخال(النص = '" + item.Text + "' , لون_الخلفية = '" + translateColorIntoArabic(GetHexColor(item.BackColor)) + "' , المؤشر = '" + translateCurserIntoArabic(item.Cursor) + "' , لون_الخط = '" + translateColorIntoArabic(GetHexColor(item.ForeColor)) + "' , العرض = " + Str(ConvertWidthIntoTiknterSystem(item.Width)) + ", حجم_الخط =" + Str(item.Font.Size) + ")"
+                VbCode &= vbCrLf & item.Name + " = حقل_ادخال(النص = '" + item.Text + "' , لون_الخلفية = '" + translateColorIntoArabic(GetHexColor(item.BackColor)) + "' , المؤشر = '" + translateCurserIntoArabic(item.Cursor) + "' , لون_الخط = '" + translateColorIntoArabic(GetHexColor(item.ForeColor)) + "' , العرض = " + Str(ConvertWidthIntoTkinterSystem(item.Width)) + ", حجم_الخط =" + Str(item.Font.Size) + ")"
                 VbCode += vbCrLf & item.Name & ".تحديد_احداثي_العرض(س = " & Str(item.Left) & " , ص = " & Str(item.Top) & ")"
                 VbCode += vbCrLf + vbCrLf
             ElseIf item.GetType.ToString.Replace("System.Windows.Forms.", "") = "Label" Then
-                VbCode &= vbCrLf & item.Name + " = ملصق(النص = '" + item.Text + "' , المؤشر = '" + translateCurserIntoArabic(item.Cursor) + "' , لون_الخلفية = '" + translateColorIntoArabic(GetHexColor(item.BackColor)) + "' , لون_الخط = '" + translateColorIntoArabic(GetHexColor(item.ForeColor)) + "' , العرض = " + Str(ConvertWidthIntoTiknterSystem(item.Width)) + ", حجم_الخط =" + Str(item.Font.Size) + " , الطول = " + Str(ConvertHeightIntoTiknterSystem(item.Height)) + ")"
+                VbCode &= vbCrLf & item.Name + " = ملصق(النص = '" + item.Text + "' , المؤشر = '" + translateCurserIntoArabic(item.Cursor) + "' , لون_الخلفية = '" + translateColorIntoArabic(GetHexColor(item.BackColor)) + "' , لون_الخط = '" + translateColorIntoArabic(GetHexColor(item.ForeColor)) + "' , العرض = " + Str(ConvertWidthIntoTkinterSystem(item.Width)) + ", حجم_الخط =" + Str(item.Font.Size) + " , الطول = " + Str(ConvertHeightIntoTkinterSystem(item.Height)) + ")"
                 VbCode += vbCrLf & item.Name & ".تحديد_احداثي_العرض(س = " & Str(item.Left) & " , ص = " & Str(item.Top) & ")"
                 VbCode += vbCrLf + vbCrLf
             ElseIf item.GetType.ToString.Replace("System.Windows.Forms.", "") = "RichTextBox" Then
-                VbCode &= vbCrLf & item.Name + " = مربع_ادخال(النص = '" + item.Text + "' , المؤشر = '" + translateCurserIntoArabic(item.Cursor) + "' , لون_الخلفية = '" + translateColorIntoArabic(GetHexColor(item.BackColor)) + "' , لون_الخط = '" + translateColorIntoArabic(GetHexColor(item.ForeColor)) + "' , العرض = " + Str(ConvertWidthIntoTiknterSystem(item.Width)) + ", حجم_الخط =" + Str(item.Font.Size) + " , الطول = " + Str(ConvertHeightIntoTiknterSystem(item.Height)) + ")"
+                VbCode &= vbCrLf & item.Name + " = مربع_ادخال(النص = '" + item.Text + "' , المؤشر = '" + translateCurserIntoArabic(item.Cursor) + "' , لون_الخلفية = '" + translateColorIntoArabic(GetHexColor(item.BackColor)) + "' , لون_الخط = '" + translateColorIntoArabic(GetHexColor(item.ForeColor)) + "' , العرض = " + Str(ConvertWidthIntoTkinterSystem(item.Width)) + ", حجم_الخط =" + Str(item.Font.Size) + " , الطول = " + Str(ConvertHeightIntoTkinterSystem(item.Height)) + ")"
                 VbCode += vbCrLf & item.Name & ".تحديد_احداثي_العرض(س = " & Str(item.Left) & " , ص = " & Str(item.Top) & ")"
                 VbCode += vbCrLf + vbCrLf
             ElseIf item.GetType.ToString.Replace("System.Windows.Forms.", "") = "CheckBox" Then
-                VbCode &= vbCrLf & item.Name + " = مربع_تحقق(النص = '" + item.Text + "' , لون_الخلفية = '" + translateColorIntoArabic(GetHexColor(item.BackColor)) + "' , المؤشر = '" + translateCurserIntoArabic(item.Cursor) + "' , لون_الخط = '" + translateColorIntoArabic(GetHexColor(item.ForeColor)) + "' , العرض = " + Str(ConvertWidthIntoTiknterSystem(item.Width)) + ")"
+                VbCode &= vbCrLf & item.Name + " = مربع_تحقق(النص = '" + item.Text + "' , لون_الخلفية = '" + translateColorIntoArabic(GetHexColor(item.BackColor)) + "' , المؤشر = '" + translateCurserIntoArabic(item.Cursor) + "' , لون_الخط = '" + translateColorIntoArabic(GetHexColor(item.ForeColor)) + "' , العرض = " + Str(ConvertWidthIntoTkinterSystem(item.Width)) + ")"
                 VbCode += vbCrLf & item.Name & ".تحديد_احداثي_العرض(س = " & Str(item.Left) & " , ص = " & Str(item.Top) & ")"
                 VbCode += vbCrLf + vbCrLf
             ElseIf item.GetType.ToString.Replace("System.Windows.Forms.", "") = "PictureBox" Then
                 ' A PictureBox is emitted as a ملصق with only back color, size and cursor.
-                VbCode &= vbCrLf & item.Name + " = ملصق(لون_الخلفية = '" + translateColorIntoArabic(GetHexColor(item.BackColor)) + "' , " + "العرض = " + Str(ConvertWidthIntoTiknterSystem(item.Width)) + " , الطول = " + Str(ConvertHeightIntoTiknterSystem(item.Height)) + " , المؤشر = '" + translateCurserIntoArabic(item.Cursor) + "')"
+                VbCode &= vbCrLf & item.Name + " = ملصق(لون_الخلفية = '" + translateColorIntoArabic(GetHexColor(item.BackColor)) + "' , " + "العرض = " + Str(ConvertWidthIntoTkinterSystem(item.Width)) + " , الطول = " + Str(ConvertHeightIntoTkinterSystem(item.Height)) + " , المؤشر = '" + translateCurserIntoArabic(item.Cursor) + "')"
                 VbCode += vbCrLf & item.Name & ".تحديد_احداثي_العرض(س = " & Str(item.Left) & " , ص = " & Str(item.Top) & ")"
                 VbCode += vbCrLf + vbCrLf
             ElseIf item.GetType.ToString.Replace("System.Windows.Forms.", "") = "ComboBox" Then
                 ' ComboBox is emitted without a back color, which matches ShowProperties disabling
                 ' the back color fields for it.
-                VbCode &= vbCrLf & item.Name + " = صندوق_اختيارات( المؤشر = '" + translateCurserIntoArabic(item.Cursor) + "' , لون_الخط = '" + translateColorIntoArabic(GetHexColor(item.ForeColor)) + "' , العرض = " + Str(ConvertWidthIntoTiknterSystem(item.Width)) + ", حجم_الخط =" + Str(item.Font.Size) + ")"
+                VbCode &= vbCrLf & item.Name + " = صندوق_اختيارات( المؤشر = '" + translateCurserIntoArabic(item.Cursor) + "' , لون_الخط = '" + translateColorIntoArabic(GetHexColor(item.ForeColor)) + "' , العرض = " + Str(ConvertWidthIntoTkinterSystem(item.Width)) + ", حجم_الخط =" + Str(item.Font.Size) + ")"
                 VbCode += vbCrLf & item.Name & ".تحديد_احداثي_العرض(س = " & Str(item.Left) & " , ص = " & Str(item.Top) & ")"
                 VbCode += vbCrLf + vbCrLf
             ElseIf item.GetType.ToString.Replace("System.Windows.Forms.", "") = "ProgressBar" Then
                 ' ProgressBar width is written in raw pixels, not through
-                ' ConvertWidthIntoTiknterSystem.
+                ' ConvertWidthIntoTkinterSystem.
                 VbCode += vbCrLf & item.Name & " = شريط_تحميل(العرض = " & Str(item.Width) & ")"
                 VbCode += vbCrLf & item.Name & ".تحديد_احداثي_العرض(س = " & Str(item.Left) & " , ص = " & Str(item.Top) & ")"
                 VbCode += vbCrLf + vbCrLf
             ElseIf item.GetType.ToString.Replace("System.Windows.Forms.", "") = "ListBox" Then
-                VbCode &= vbCrLf & item.Name + " = عارض_القوائم( لون_الخلفية = '" + translateColorIntoArabic(GetHexColor(item.BackColor)) + "' , المؤشر = '" + translateCurserIntoArabic(item.Cursor) + "' , لون_الخط = '" + translateColorIntoArabic(GetHexColor(item.ForeColor)) + "' , العرض = " + Str(ConvertWidthIntoTiknterSystem(item.Width)) + ", حجم_الخط =" + Str(item.Font.Size) + " , الطول = " + Str(ConvertHeightIntoTiknterSystem(item.Height)) + ")"
+                VbCode &= vbCrLf & item.Name + " = عارض_القوائم( لون_الخلفية = '" + translateColorIntoArabic(GetHexColor(item.BackColor)) + "' , المؤشر = '" + translateCurserIntoArabic(item.Cursor) + "' , لون_الخط = '" + translateColorIntoArabic(GetHexColor(item.ForeColor)) + "' , العرض = " + Str(ConvertWidthIntoTkinterSystem(item.Width)) + ", حجم_الخط =" + Str(item.Font.Size) + " , الطول = " + Str(ConvertHeightIntoTkinterSystem(item.Height)) + ")"
                 VbCode += vbCrLf & item.Name & ".تحديد_احداثي_العرض(س = " & Str(item.Left) & " , ص = " & Str(item.Top) & ")"
                 VbCode += vbCrLf + vbCrLf
             ElseIf item.GetType.ToString.Replace("System.Windows.Forms.", "") = "TrackBar" Then

@@ -122,7 +122,7 @@ Public Class RuleTests
     <Fact>
     Public Sub SizesConvertToCharacterUnitsByBand()
         Assert.Equal({8.0, 10, 11, 14, 14, 17, 20, 22, 27, 30, 39},
-                     {60, 68, 80, 90.5, 95, 110, 125, 140, 170, 190, 240}.Select(Function(w) ConvertWidthIntoTiknterSystem(w)))
-        Assert.Equal({6.0, 15}, {99, 200}.Select(Function(h) CDbl(ConvertHeightIntoTiknterSystem(h))))
+                     {60, 68, 80, 90.5, 95, 110, 125, 140, 170, 190, 240}.Select(Function(w) ConvertWidthIntoTkinterSystem(w)))
+        Assert.Equal({6.0, 15}, {99, 200}.Select(Function(h) CDbl(ConvertHeightIntoTkinterSystem(h))))
     End Sub
 End Class
