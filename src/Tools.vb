@@ -127,151 +127,151 @@ Public Class Tools
                 AddHandler Newbutton.MouseDown, AddressOf Item_MouseDown
                 AddHandler Newbutton.Click, AddressOf Item_Click
             ElseIf Vars(0) = "Label" Then            ''============================================== عنصر ملصق
-                Dim Newbutton As New Label
+                Dim NewItem As New Label
 
-                Newbutton.Name = Vars(1)
-                Newbutton.Text = translateDesIntoText(Vars(2))
-                Newbutton.BackColor = HexToColor(translateColorIntoHtml(Vars(3)))
-                Newbutton.ForeColor = HexToColor(translateColorIntoHtml(Vars(4)))
-                Newbutton.Width = Vars(5)
-                Newbutton.Height = Vars(6)
-                Newbutton.Font = New Font("tahoma", Convert.ToSingle(Vars(7), Globalization.CultureInfo.InvariantCulture), FontStyle.Regular)
+                NewItem.Name = Vars(1)
+                NewItem.Text = translateDesIntoText(Vars(2))
+                NewItem.BackColor = HexToColor(translateColorIntoHtml(Vars(3)))
+                NewItem.ForeColor = HexToColor(translateColorIntoHtml(Vars(4)))
+                NewItem.Width = Vars(5)
+                NewItem.Height = Vars(6)
+                NewItem.Font = New Font("tahoma", Convert.ToSingle(Vars(7), Globalization.CultureInfo.InvariantCulture), FontStyle.Regular)
 
-                Newbutton.Cursor = translateCurserIntoVB(Vars(8))
+                NewItem.Cursor = translateCurserIntoVB(Vars(8))
 
 
-                Newbutton.Location = New Point(Vars(9), Vars(10))
-                innerForm.Controls.Add(Newbutton)
+                NewItem.Location = New Point(Vars(9), Vars(10))
+                innerForm.Controls.Add(NewItem)
 
-                AddHandler Newbutton.MouseUp, AddressOf Item_MouseUp
-                AddHandler Newbutton.MouseMove, AddressOf Item_MouseMove
+                AddHandler NewItem.MouseUp, AddressOf Item_MouseUp
+                AddHandler NewItem.MouseMove, AddressOf Item_MouseMove
                 ' Labels use their own MouseDown and Click handlers, which cast the sender to
                 ' Label and make it the active control themselves.
-                AddHandler Newbutton.MouseDown, AddressOf Label_MouseDown
-                AddHandler Newbutton.Click, AddressOf Label_Click
+                AddHandler NewItem.MouseDown, AddressOf Label_MouseDown
+                AddHandler NewItem.Click, AddressOf Label_Click
             ElseIf Vars(0) = "TextBox" Then
-                Dim Newbutton As New TextBox           ''============================================== عنصر حقل ادخال
+                Dim NewItem As New TextBox           ''============================================== عنصر حقل ادخال
 
-                Newbutton.Name = Vars(1)
-                Newbutton.Text = translateDesIntoText(Vars(2))
-                Newbutton.BackColor = HexToColor(translateColorIntoHtml(Vars(3)))
-                Newbutton.ForeColor = HexToColor(translateColorIntoHtml(Vars(4)))
-                Newbutton.Width = Vars(5)
-                Newbutton.Font = New Font("tahoma", Convert.ToSingle(Vars(6), Globalization.CultureInfo.InvariantCulture), FontStyle.Regular)
-                Newbutton.Cursor = translateCurserIntoVB(Vars(7))
-                Newbutton.Location = New Point(Vars(8), Vars(9))
-                innerForm.Controls.Add(Newbutton)
+                NewItem.Name = Vars(1)
+                NewItem.Text = translateDesIntoText(Vars(2))
+                NewItem.BackColor = HexToColor(translateColorIntoHtml(Vars(3)))
+                NewItem.ForeColor = HexToColor(translateColorIntoHtml(Vars(4)))
+                NewItem.Width = Vars(5)
+                NewItem.Font = New Font("tahoma", Convert.ToSingle(Vars(6), Globalization.CultureInfo.InvariantCulture), FontStyle.Regular)
+                NewItem.Cursor = translateCurserIntoVB(Vars(7))
+                NewItem.Location = New Point(Vars(8), Vars(9))
+                innerForm.Controls.Add(NewItem)
 
-                AddHandler Newbutton.MouseUp, AddressOf Item_MouseUp
-                AddHandler Newbutton.MouseMove, AddressOf Item_MouseMove
-                AddHandler Newbutton.MouseDown, AddressOf Item_MouseDown
-                AddHandler Newbutton.Click, AddressOf Item_Click
+                AddHandler NewItem.MouseUp, AddressOf Item_MouseUp
+                AddHandler NewItem.MouseMove, AddressOf Item_MouseMove
+                AddHandler NewItem.MouseDown, AddressOf Item_MouseDown
+                AddHandler NewItem.Click, AddressOf Item_Click
             ElseIf Vars(0) = "RichTextBox" Then
-                Dim Newbutton As New RichTextBox        ''============================================== عنصر مربع ادخال
+                Dim NewItem As New RichTextBox        ''============================================== عنصر مربع ادخال
 
-                Newbutton.Name = Vars(1)
-                Newbutton.Text = translateDesIntoText(Vars(2))
-                Newbutton.BackColor = HexToColor(translateColorIntoHtml(Vars(3)))
-                Newbutton.ForeColor = HexToColor(translateColorIntoHtml(Vars(4)))
-                Newbutton.Width = Vars(5)
-                Newbutton.Height = Vars(6)
-                Newbutton.Font = New Font("tahoma", Convert.ToSingle(Vars(7), Globalization.CultureInfo.InvariantCulture), FontStyle.Regular)
-                Newbutton.Cursor = translateCurserIntoVB(Vars(8))
-                Newbutton.Location = New Point(Vars(9), Vars(10))
-                Newbutton.BorderStyle = BorderStyle.None
-                innerForm.Controls.Add(Newbutton)
-                AddHandler Newbutton.MouseUp, AddressOf Item_MouseUp
-                AddHandler Newbutton.MouseMove, AddressOf Item_MouseMove
-                AddHandler Newbutton.MouseDown, AddressOf Item_MouseDown
-                AddHandler Newbutton.Click, AddressOf Item_Click
+                NewItem.Name = Vars(1)
+                NewItem.Text = translateDesIntoText(Vars(2))
+                NewItem.BackColor = HexToColor(translateColorIntoHtml(Vars(3)))
+                NewItem.ForeColor = HexToColor(translateColorIntoHtml(Vars(4)))
+                NewItem.Width = Vars(5)
+                NewItem.Height = Vars(6)
+                NewItem.Font = New Font("tahoma", Convert.ToSingle(Vars(7), Globalization.CultureInfo.InvariantCulture), FontStyle.Regular)
+                NewItem.Cursor = translateCurserIntoVB(Vars(8))
+                NewItem.Location = New Point(Vars(9), Vars(10))
+                NewItem.BorderStyle = BorderStyle.None
+                innerForm.Controls.Add(NewItem)
+                AddHandler NewItem.MouseUp, AddressOf Item_MouseUp
+                AddHandler NewItem.MouseMove, AddressOf Item_MouseMove
+                AddHandler NewItem.MouseDown, AddressOf Item_MouseDown
+                AddHandler NewItem.Click, AddressOf Item_Click
             ElseIf Vars(0) = "CheckBox" Then
-                Dim Newbutton As New CheckBox              ''============================================== عنصر مربع التحقق
+                Dim NewItem As New CheckBox              ''============================================== عنصر مربع التحقق
 
-                Newbutton.Name = Vars(1)
-                Newbutton.Text = translateDesIntoText(Vars(2))
-                Newbutton.BackColor = HexToColor(translateColorIntoHtml(Vars(3)))
-                Newbutton.ForeColor = HexToColor(translateColorIntoHtml(Vars(4)))
-                Newbutton.Width = Vars(5)
-                Newbutton.Cursor = translateCurserIntoVB(Vars(6))
-                Newbutton.Location = New Point(Vars(7), Vars(8))
-                innerForm.Controls.Add(Newbutton)
-                AddHandler Newbutton.MouseUp, AddressOf Item_MouseUp
-                AddHandler Newbutton.MouseMove, AddressOf Item_MouseMove
-                AddHandler Newbutton.MouseDown, AddressOf Item_MouseDown
-                AddHandler Newbutton.Click, AddressOf Item_Click
+                NewItem.Name = Vars(1)
+                NewItem.Text = translateDesIntoText(Vars(2))
+                NewItem.BackColor = HexToColor(translateColorIntoHtml(Vars(3)))
+                NewItem.ForeColor = HexToColor(translateColorIntoHtml(Vars(4)))
+                NewItem.Width = Vars(5)
+                NewItem.Cursor = translateCurserIntoVB(Vars(6))
+                NewItem.Location = New Point(Vars(7), Vars(8))
+                innerForm.Controls.Add(NewItem)
+                AddHandler NewItem.MouseUp, AddressOf Item_MouseUp
+                AddHandler NewItem.MouseMove, AddressOf Item_MouseMove
+                AddHandler NewItem.MouseDown, AddressOf Item_MouseDown
+                AddHandler NewItem.Click, AddressOf Item_Click
 
             ElseIf Vars(0) = "PictureBox" Then                    ''============================================== عنصر صورة
                 ' PictureBox records are rebuilt as a Label. After loading, GenerateDesigneCode
                 ' and GenrateArabicCode therefore see it and write it as a Label.
-                Dim Newbutton As New Label
+                Dim NewItem As New Label
 
-                Newbutton.Name = Vars(1)
-                Newbutton.BackColor = HexToColor(translateColorIntoHtml(Vars(2)))
-                Newbutton.ForeColor = HexToColor(translateColorIntoHtml(Vars(3)))
-                Newbutton.Width = Vars(4)
-                Newbutton.Height = Vars(5)
-                Newbutton.Cursor = translateCurserIntoVB(Vars(6))
-                Newbutton.Location = New Point(Vars(7), Vars(8))
-                innerForm.Controls.Add(Newbutton)
-                AddHandler Newbutton.MouseUp, AddressOf Item_MouseUp
-                AddHandler Newbutton.MouseMove, AddressOf Item_MouseMove
-                AddHandler Newbutton.MouseDown, AddressOf Item_MouseDown
-                AddHandler Newbutton.Click, AddressOf Item_Click
+                NewItem.Name = Vars(1)
+                NewItem.BackColor = HexToColor(translateColorIntoHtml(Vars(2)))
+                NewItem.ForeColor = HexToColor(translateColorIntoHtml(Vars(3)))
+                NewItem.Width = Vars(4)
+                NewItem.Height = Vars(5)
+                NewItem.Cursor = translateCurserIntoVB(Vars(6))
+                NewItem.Location = New Point(Vars(7), Vars(8))
+                innerForm.Controls.Add(NewItem)
+                AddHandler NewItem.MouseUp, AddressOf Item_MouseUp
+                AddHandler NewItem.MouseMove, AddressOf Item_MouseMove
+                AddHandler NewItem.MouseDown, AddressOf Item_MouseDown
+                AddHandler NewItem.Click, AddressOf Item_Click
             ElseIf Vars(0) = "ComboBox" Then                    ''============================================== عنصر صندوق اختيارات
-                Dim Newbutton As New ComboBox
+                Dim NewItem As New ComboBox
 
-                Newbutton.Name = Vars(1)
-                Newbutton.BackColor = HexToColor(translateColorIntoHtml(Vars(2)))
-                Newbutton.ForeColor = HexToColor(translateColorIntoHtml(Vars(3)))
-                Newbutton.Width = Vars(4)
-                Newbutton.Font = New Font("tahoma", Convert.ToSingle(Vars(5), Globalization.CultureInfo.InvariantCulture), FontStyle.Regular)
-                Newbutton.Cursor = translateCurserIntoVB(Vars(6))
-                Newbutton.Location = New Point(Vars(7), Vars(8))
-                innerForm.Controls.Add(Newbutton)
-                AddHandler Newbutton.MouseUp, AddressOf Item_MouseUp
-                AddHandler Newbutton.MouseMove, AddressOf Item_MouseMove
-                AddHandler Newbutton.MouseDown, AddressOf Item_MouseDown
-                AddHandler Newbutton.Click, AddressOf Item_Click
+                NewItem.Name = Vars(1)
+                NewItem.BackColor = HexToColor(translateColorIntoHtml(Vars(2)))
+                NewItem.ForeColor = HexToColor(translateColorIntoHtml(Vars(3)))
+                NewItem.Width = Vars(4)
+                NewItem.Font = New Font("tahoma", Convert.ToSingle(Vars(5), Globalization.CultureInfo.InvariantCulture), FontStyle.Regular)
+                NewItem.Cursor = translateCurserIntoVB(Vars(6))
+                NewItem.Location = New Point(Vars(7), Vars(8))
+                innerForm.Controls.Add(NewItem)
+                AddHandler NewItem.MouseUp, AddressOf Item_MouseUp
+                AddHandler NewItem.MouseMove, AddressOf Item_MouseMove
+                AddHandler NewItem.MouseDown, AddressOf Item_MouseDown
+                AddHandler NewItem.Click, AddressOf Item_Click
             ElseIf Vars(0) = "ListBox" Then                    ''============================================== عنصر عارض القوائم
-                Dim Newbutton As New ListBox
+                Dim NewItem As New ListBox
 
-                Newbutton.Name = Vars(1)
-                Newbutton.BackColor = HexToColor(translateColorIntoHtml(Vars(2)))
-                Newbutton.ForeColor = HexToColor(translateColorIntoHtml(Vars(3)))
-                Newbutton.Width = Vars(4)
-                Newbutton.Height = Vars(5)
-                Newbutton.Font = New Font("tahoma", Convert.ToSingle(Vars(6), Globalization.CultureInfo.InvariantCulture), FontStyle.Regular)
-                Newbutton.Cursor = translateCurserIntoVB(Vars(7))
-                Newbutton.Location = New Point(Vars(8), Vars(9))
-                innerForm.Controls.Add(Newbutton)
-                AddHandler Newbutton.MouseUp, AddressOf Item_MouseUp
-                AddHandler Newbutton.MouseMove, AddressOf Item_MouseMove
-                AddHandler Newbutton.MouseDown, AddressOf Item_MouseDown
-                AddHandler Newbutton.Click, AddressOf Item_Click
+                NewItem.Name = Vars(1)
+                NewItem.BackColor = HexToColor(translateColorIntoHtml(Vars(2)))
+                NewItem.ForeColor = HexToColor(translateColorIntoHtml(Vars(3)))
+                NewItem.Width = Vars(4)
+                NewItem.Height = Vars(5)
+                NewItem.Font = New Font("tahoma", Convert.ToSingle(Vars(6), Globalization.CultureInfo.InvariantCulture), FontStyle.Regular)
+                NewItem.Cursor = translateCurserIntoVB(Vars(7))
+                NewItem.Location = New Point(Vars(8), Vars(9))
+                innerForm.Controls.Add(NewItem)
+                AddHandler NewItem.MouseUp, AddressOf Item_MouseUp
+                AddHandler NewItem.MouseMove, AddressOf Item_MouseMove
+                AddHandler NewItem.MouseDown, AddressOf Item_MouseDown
+                AddHandler NewItem.Click, AddressOf Item_Click
             ElseIf Vars(0) = "TrackBar" Then           ''============================================== عنصر مفتاح الصوت
-                Dim Newbutton As New TrackBar
+                Dim NewItem As New TrackBar
 
-                Newbutton.Name = Vars(1)
-                Newbutton.BackColor = HexToColor(translateColorIntoHtml(Vars(2)))
-                Newbutton.Width = Vars(3)
-                Newbutton.Cursor = translateCurserIntoVB(Vars(4))
-                Newbutton.Location = New Point(Vars(5), Vars(6))
-                innerForm.Controls.Add(Newbutton)
-                AddHandler Newbutton.MouseUp, AddressOf Item_MouseUp
-                AddHandler Newbutton.MouseMove, AddressOf Item_MouseMove
-                AddHandler Newbutton.MouseDown, AddressOf Item_MouseDown
-                AddHandler Newbutton.Click, AddressOf Item_Click
+                NewItem.Name = Vars(1)
+                NewItem.BackColor = HexToColor(translateColorIntoHtml(Vars(2)))
+                NewItem.Width = Vars(3)
+                NewItem.Cursor = translateCurserIntoVB(Vars(4))
+                NewItem.Location = New Point(Vars(5), Vars(6))
+                innerForm.Controls.Add(NewItem)
+                AddHandler NewItem.MouseUp, AddressOf Item_MouseUp
+                AddHandler NewItem.MouseMove, AddressOf Item_MouseMove
+                AddHandler NewItem.MouseDown, AddressOf Item_MouseDown
+                AddHandler NewItem.Click, AddressOf Item_Click
             ElseIf Vars(0) = "ProgressBar" Then           ''============================================== عنصر شريط تحميل
-                Dim Newbutton As New ProgressBar
+                Dim NewItem As New ProgressBar
 
-                Newbutton.Name = Vars(1)
-                Newbutton.Width = Vars(2)
-                Newbutton.Location = New Point(Vars(3), Vars(4))
-                innerForm.Controls.Add(Newbutton)
-                AddHandler Newbutton.MouseUp, AddressOf Item_MouseUp
-                AddHandler Newbutton.MouseMove, AddressOf Item_MouseMove
-                AddHandler Newbutton.MouseDown, AddressOf Item_MouseDown
-                AddHandler Newbutton.Click, AddressOf Item_Click
+                NewItem.Name = Vars(1)
+                NewItem.Width = Vars(2)
+                NewItem.Location = New Point(Vars(3), Vars(4))
+                innerForm.Controls.Add(NewItem)
+                AddHandler NewItem.MouseUp, AddressOf Item_MouseUp
+                AddHandler NewItem.MouseMove, AddressOf Item_MouseMove
+                AddHandler NewItem.MouseDown, AddressOf Item_MouseDown
+                AddHandler NewItem.Click, AddressOf Item_Click
             End If
         Next
         innerForm.UpdateListItems()
@@ -646,7 +646,7 @@ Public Class Tools
     ''' Sizes the borderless window to the splash image plus 12 by 45. boot_Tick restores a sizable
     ''' border when the splash ends.
     ''' </summary>
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub Tools_Load(sender As Object, e As EventArgs) Handles Me.Load
         MenuStrip1.ForeColor = Color.White
         Me.Size = bootPict.Size
         Me.Height += 45
@@ -813,15 +813,15 @@ Public Class Tools
     End Sub
 
     Public Sub Label_Click(sender As Object, e As EventArgs)
-        Dim newinnerForm As Label = sender
-        innerForm.ActiveControl = newinnerForm
+        Dim temLabel As Label = sender
+        innerForm.ActiveControl = temLabel
         ShowProperties()
     End Sub
 
     Public Sub Label_MouseDown(sender As Object, e As MouseEventArgs)
 
-        Dim newinnerForm As Label = sender
-        innerForm.ActiveControl = newinnerForm
+        Dim temLabel As Label = sender
+        innerForm.ActiveControl = temLabel
 
         If e.Button = MouseButtons.Right Then
             innerForm.ActiveControl.Capture = True
@@ -860,10 +860,10 @@ Public Class Tools
         ' Only the pressed control, which MouseDown made active, holds the capture. Hovering
         ' reads no ActiveControl, which is Nothing after builed.
         If sender.Capture Then
-            Dim halfwidth = CInt(e.X - innerForm.ActiveControl.Width / 2)
-            Dim halfheig = CInt(e.Y - innerForm.ActiveControl.Height / 2)
+            Dim dX = CInt(e.X - innerForm.ActiveControl.Width / 2)
+            Dim dY = CInt(e.Y - innerForm.ActiveControl.Height / 2)
 
-            innerForm.ActiveControl.Location = New Point(innerForm.ActiveControl.Location.X + halfwidth, innerForm.ActiveControl.Location.Y + halfheig)
+            innerForm.ActiveControl.Location = New Point(innerForm.ActiveControl.Location.X + dX, innerForm.ActiveControl.Location.Y + dY)
         End If
     End Sub
 
