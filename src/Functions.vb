@@ -54,21 +54,18 @@ Public Class Functions
     ''' Drops alpha. Each channel is two upper-case hex digits.
     ''' </summary>
     Public Shared Function GetHexColor(ByVal color As Color) As String
-        Dim hexValue As String = String.Format("#{0:X2}{1:X2}{2:X2}", color.R, color.G, color.B)
-        Return hexValue
+        Return String.Format("#{0:X2}{1:X2}{2:X2}", color.R, color.G, color.B)
     End Function
     ''' <summary>
     ''' Reverses translateColorIntoArabic. For example, "وو0000" gives "#ff0000". "##" is collapsed
     ''' so input already starting with "#" works.
     ''' </summary>
     Public Shared Function translateColorIntoHtml(ByVal Color As String)
-        Dim newColor As String = ("#" & Color.Replace("ا", "a").Replace("ب", "b").Replace("ج", "c").Replace("د", "d").Replace("ه", "e").Replace("و", "f")).Replace("##", "#")
-        Return newColor
+        Return ("#" & Color.Replace("ا", "a").Replace("ب", "b").Replace("ج", "c").Replace("د", "d").Replace("ه", "e").Replace("و", "f")).Replace("##", "#")
     End Function
     Public Shared Function translateColorIntoArabic(ByVal Color As String)
         ' Upper-cases first so both letter cases map. For example, "#ff0000" gives "وو0000".
-        Dim newColor As String = Color.ToUpper().Replace("#", "").Replace("A", "ا").Replace("B", "ب").Replace("C", "ج").Replace("D", "د").Replace("E", "ه").Replace("F", "و")
-        Return newColor
+        Return Color.ToUpper().Replace("#", "").Replace("A", "ا").Replace("B", "ب").Replace("C", "ج").Replace("D", "د").Replace("E", "ه").Replace("F", "و")
     End Function
     ''' <summary>
     ''' Keeps a text out of the .des separators: "%", "|" and vbCr become "%25", "%7C" and "%0D".
@@ -98,8 +95,7 @@ Public Class Functions
     Public Shared Function translateCurserIntoEnglish(ByVal curser As String)
         If curser = "عادي" Then Return "arrow"
         ' Names not listed pass through unchanged.
-        Dim newCurser As String = curser.Replace("اضافة", "tcross").Replace("تحميل", "watch").Replace("تحريك", "fleur").Replace("قلب", "heart")
-        Return newCurser
+        Return curser.Replace("اضافة", "tcross").Replace("تحميل", "watch").Replace("تحريك", "fleur").Replace("قلب", "heart")
     End Function
     Public Shared Function translateCurserIntoVB(ByVal curser)
         ' Both empty and unknown names give the default cursor.

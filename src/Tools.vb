@@ -796,10 +796,7 @@ Public Class Tools
             innerForm.Top = 50
             Me.FormBorderStyle = Windows.Forms.FormBorderStyle.Sizable
             Me.WindowState = Windows.Forms.FormWindowState.Maximized
-            Dim size2 As New Size
-            size2.Width = 800
-            size2.Height = 680
-            Me.MinimumSize = size2
+            Me.MinimumSize = New Size(800, 680)
             boot.Enabled = False
 
         End If
